@@ -185,6 +185,81 @@ Public Class frm_F1
     End Function
 
     ''' <summary>
+    ''' Runs on the DOIT thread and touches no control: it sets the VarDef fields, which
+    ''' Timer1_Tick shows, and Step_Index 3 once CalsaNo.zip is on the desktop.
+    ''' </summary>
+    Private Sub Gather_info()
+        Proc_State = 1
+        Dim System32 As String = Path.Combine(Environment.GetEnvironmentVariable("SystemRoot"), "System32")
+        Dim DxDiag As String = Path.Combine(System32, "dxdiag.exe")
+        Dim MSInfo As String = Path.Combine(System32, "msinfo32.exe")
+        For Each Tool As String In New String() {DxDiag, MSInfo}
+            If Not File.Exists(Tool) Then
+                Err_Text = Err_Text & Tool & " not found" & vbCrLf
+                Err_Exits = True
+            End If
+        Next
+
+        Proc_State = 2
+        adminTest = CStr(New Security.Principal.WindowsPrincipal(Security.Principal.WindowsIdentity.GetCurrent()).IsInRole(Security.Principal.WindowsBuiltInRole.Administrator))
+
+        Proc_State = 3
+        Dim UAC As Boolean = False
+        Dim Policies As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Policies\System")
+        If Policies IsNot Nothing Then
+            UAC = CInt(Policies.GetValue("EnableLUA", 0)) <> 0
+        End If
+
+        Dim Work As String = Path.Combine(Path.GetTempPath(), "CalsaNo")
+        Directory.CreateDirectory(Work)
+
+        Proc_State = 4
+        If File.Exists(DxDiag) Then
+            Process.Start(DxDiag, "/t """ & Path.Combine(Work, "DxDiag.txt") & """").WaitForExit()
+        End If
+
+        Proc_State = 5
+        If File.Exists(MSInfo) Then
+            Process.Start(MSInfo, "/report """ & Path.Combine(Work, "MSInfo.txt") & """").WaitForExit()
+        End If
+
+        Proc_State = 6
+        Select Case Environment.OSVersion.Version.Major & "." & Environment.OSVersion.Version.Minor
+            Case "4.10" : OS = 1
+            Case "4.90" : OS = 2
+            Case "4.0" : OS = 3
+            Case "5.0" : OS = 4
+            Case "5.1" : OS = 5
+            Case "5.2" : OS = 6
+            Case "6.0" : OS = If(Environment.Is64BitOperatingSystem, 8, 7)
+            Case "6.1" : OS = 9
+            Case Else : OS = 0
+        End Select
+        OS_DATA(0) = Environment.OSVersion.Platform.ToString()
+        OS_DATA(1) = CStr(Environment.OSVersion.Version.Major)
+        OS_DATA(2) = CStr(Environment.OSVersion.Version.Minor)
+        OS_DATA(3) = Environment.OSVersion.ServicePack
+        Dim InstallDate As String = OperatingSystem_GetInstallDate()
+
+        Proc_State = 7
+        File.WriteAllText(Path.Combine(Work, "CalsaNo.txt"), _
+            "OS: " & OS_Name(OS) & " " & String.Join("/", OS_DATA, 0, 4) & vbCrLf & _
+            "Install date: " & InstallDate & vbCrLf & _
+            "Admin rights: " & adminTest & vbCrLf & _
+            "UAC: " & UAC & vbCrLf & _
+            "Errors:" & Err_Text)
+
+        Proc_State = 8
+        Dim Zip As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Desktop), "CalsaNo.zip")
+        File.Delete(Zip)
+        Compression.ZipFile.CreateFromDirectory(Work, Zip)
+        Directory.Delete(Work, True)
+
+        Proc_State = 9
+        Step_Index = 3
+    End Sub
+
+    ''' <summary>
     ''' Timer1 is a Windows Forms timer, so this runs on the UI thread every 200 ms and can update
     ''' controls from the shared state.
     ''' </summary>
