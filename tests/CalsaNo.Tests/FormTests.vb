@@ -1,6 +1,3 @@
-Imports System.IO.Compression
-Imports System.Reflection
-
 ''' <summary>
 ''' Drives the real forms as the program joins them: events are raised on the real controls, and
 ''' the VarDef fields are reset before each test.
