@@ -10,10 +10,10 @@ Public Class frm_Start
 ''' </summary>
 Private Sub ital_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ital.MouseClick
     Lang = 2
-    Dim frm_newFrom1 As New frm_F1
+    Dim frm_newForm1 As New frm_F1
     Me.Visible = False
     ' The start screen is only hidden while ShowDialog blocks. It closes once frm_F1 has returned.
-    frm_newFrom1.ShowDialog()
+    frm_newForm1.ShowDialog()
     Me.Close()
 
 End Sub
@@ -36,9 +36,9 @@ End Sub
 ''' </summary>
 Private Sub german_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles german.MouseClick
     Lang = 1
-    Dim frm_newFrom1 As New frm_F1
+    Dim frm_newForm1 As New frm_F1
     Me.Visible = False
-    frm_newFrom1.ShowDialog()
+    frm_newForm1.ShowDialog()
     Me.Close()
 
 End Sub
@@ -49,9 +49,9 @@ End Sub
 
 Private Sub french_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles french.MouseClick
     Lang = 3
-    Dim frm_newFrom1 As New frm_F1
+    Dim frm_newForm1 As New frm_F1
     Me.Visible = False
-    frm_newFrom1.ShowDialog()
+    frm_newForm1.ShowDialog()
     Me.Close()
 End Sub
 
@@ -82,25 +82,25 @@ End Sub
 ''' </summary>
 Private Sub us_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles us.Click
     Lang = 5
-    Dim frm_newFrom1 As New frm_F1
+    Dim frm_newForm1 As New frm_F1
     Me.Visible = False
-    frm_newFrom1.ShowDialog()
+    frm_newForm1.ShowDialog()
     Me.Close()
 End Sub
 
 Private Sub uk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles uk.Click
     Lang = 4
-    Dim frm_newFrom1 As New frm_F1
+    Dim frm_newForm1 As New frm_F1
     Me.Visible = False
-    frm_newFrom1.ShowDialog()
+    frm_newForm1.ShowDialog()
     Me.Close()
 End Sub
 
 Private Sub spain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles spain.Click
     Lang = 6
-    Dim frm_newFrom1 As New frm_F1
+    Dim frm_newForm1 As New frm_F1
     Me.Visible = False
-    frm_newFrom1.ShowDialog()
+    frm_newForm1.ShowDialog()
     Me.Close()
 End Sub
 End Class
