@@ -147,7 +147,7 @@ Module VarDef
     ''' Starts as a space plus CR LF, three characters, not empty.
     ''' </summary>
     Public Err_Text As String = " " & vbCrLf
-    Public Err_Exits As Boolean
+    Public Err_Exists As Boolean
     ''' <summary>
     ''' A single ListView instance, created with the module and shared by every form that uses it.
     ''' </summary>

@@ -196,7 +196,7 @@ Public Class frm_F1
         For Each Tool As String In New String() {DxDiag, MSInfo}
             If Not File.Exists(Tool) Then
                 Err_Text = Err_Text & Tool & " not found" & vbCrLf
-                Err_Exits = True
+                Err_Exists = True
             End If
         Next
 

@@ -14,7 +14,7 @@ Public Class FormTests
         Step_Index = 1
         Proc_State = 0
         Err_Text = " " & vbCrLf
-        Err_Exits = False
+        Err_Exists = False
         OS = 0
         Array.Clear(OS_DATA, 0, OS_DATA.Length)
         adminTest = Nothing
@@ -205,7 +205,7 @@ Public Class FormTests
             Assert.Contains(Path.Combine(Empty, "System32", "dxdiag.exe") & " not found", Text)
             Assert.Contains(Path.Combine(Empty, "System32", "msinfo32.exe") & " not found", Text)
         End Using
-        Assert.True(Err_Exits)
+        Assert.True(Err_Exists)
     End Sub
 
     <Fact>
