@@ -8,7 +8,7 @@ Public Class frm_F1
     ''' <summary>
     ''' Created once with the form, so the worker can run only once per form instance.
     ''' </summary>
-    Public DOIT As New Threading.Thread(AddressOf Gather_info)
+    Public Gather_Thread As New Threading.Thread(AddressOf Gather_info)
 
 
 
@@ -146,7 +146,7 @@ Public Class frm_F1
 
             ' Start may be called only once on a Thread object. Hiding Button1 just above keeps a
             ' second click from reaching this line again.
-            DOIT.Start()
+            Gather_Thread.Start()
 
 
         ElseIf Step_Index = 5 Then
@@ -185,7 +185,7 @@ Public Class frm_F1
     End Function
 
     ''' <summary>
-    ''' Runs on the DOIT thread and touches no control: it sets the VarDef fields, which
+    ''' Runs on Gather_Thread and touches no control: it sets the VarDef fields, which
     ''' Timer1_Tick shows, and Step_Index 3 once CalsaNo.zip is on the desktop.
     ''' </summary>
     Private Sub Gather_info()

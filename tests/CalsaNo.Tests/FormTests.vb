@@ -71,7 +71,7 @@ Public Class FormTests
     Private Shared Sub Gather(ByVal f1 As frm_F1)
         ClickOn(f1.Button1)
         ClickOn(f1.Button1)
-        f1.DOIT.Join()
+        f1.Gather_Thread.Join()
         Raise(f1.Timer1, "OnTick")
     End Sub
 
@@ -166,7 +166,7 @@ Public Class FormTests
             ClickOn(F1.Button1)
             Assert.True(F1.Wait_Text.Visible AndAlso F1.Label3.Visible AndAlso Not F1.Button1.Visible)
             Assert.Equal(F3_2, F1.Wait_Text.Text)
-            F1.DOIT.Join()
+            F1.Gather_Thread.Join()
             Raise(F1.Timer1, "OnTick")
 
             Assert.True(F1.OK_Icon.Visible AndAlso Not F1.Wait_Text.Visible)
